@@ -1,7 +1,6 @@
 ' Stand-in for the maker's LrSystemCore library, which no registry serves: the settings store
 ' ModRegedit, kept here in an XML file beside the program, and ExEnum's enum-to-table helper.
 Imports System.ComponentModel
-Imports System.Data
 Imports System.IO
 Imports System.Text.RegularExpressions
 
