@@ -24,10 +24,11 @@ Public Module KySoXMLHelper
             ' empty row.
             dt.Rows.Add(dr)
             ' Drops the first and last character, the outer quotes. Example: "a":"1","b":"2"
-            ' leaves a":"1","b":"2 and splits into a, 1, b, 2. Even indexes are keys and odd
-            ' indexes are values. Braces or these quote sequences inside a value are split
-            ' too.
-            Dim s_val = s.Substring(1, s.Length - 2).Split(New String() {""",""", """:""", """,", ",""", """:"}, StringSplitOptions.None)
+            ' leaves a":"1","b":"2 and splits into a, 1, b, 2. A last value written without
+            ' quotes (a number, true, false or null) keeps its last character. Even indexes are
+            ' keys and odd indexes are values. Braces or these quote sequences inside a value
+            ' are split too.
+            Dim s_val = s.Substring(1, s.Length - If(Char.IsLetterOrDigit(s.Last), 1, 2)).Split(New String() {""",""", """:""", """,", ",""", """:"}, StringSplitOptions.None)
 
             For i = 0 To s_val.Length - 1 Step 2
                 ' With an odd count, the last key has no value and is dropped.
@@ -254,12 +255,14 @@ Public Class JsonSurpport
                 ' DateTime, String and Char columns are quoted. Dates use the current
                 ' culture's ToString format.
                 If col.DataType.Name.ToLower.Contains("date") OrElse col.DataType.Name.ToLower.Contains("string") OrElse col.DataType.Name.ToLower.Contains("char") Then
-                    ' Only backslash and double quote are escaped.
-                    rs += """" & dr(col.ColumnName).ToString.Replace("\", "\\").Replace("""", "\""") & """"
+                    ' Backslash and double quote are escaped, and control characters become \u00XX.
+                    rs += """" & Text.RegularExpressions.Regex.Replace(dr(col.ColumnName).ToString.Replace("\", "\\").Replace("""", "\"""), "[\x00-\x1F]", Function(m) "\u" & AscW(m.Value).ToString("x4")) & """"
+                ElseIf IsDBNull(dr(col.ColumnName)) Then
+                    rs += "null"
                 Else
-                    ' Treats "." as the thousands mark and "," as the decimal mark. Example:
-                    ' 1.234,5 becomes 1234.5.
-                    rs += dr(col.ColumnName).ToString.Replace(".", "").Replace(",", ".").Replace("\", "\\").Replace("""", "\""") & ""
+                    ' Numbers are written with a dot as the decimal mark whatever the culture,
+                    ' and True/False as true/false.
+                    rs += Convert.ToString(dr(col.ColumnName), Globalization.CultureInfo.InvariantCulture).ToLower.Replace("\", "\\").Replace("""", "\""") & ""
                 End If
 
                 If Not c Then c = True

@@ -10,13 +10,14 @@ Imports XuatXML12
 Public Class JsonTests
     <Fact>
     Public Sub JsonToDB_ArrayOfObjects_GivesARowEach()
-        Dim dt = KySoXMLHelper.JsonToDB("[{""a"":""x"",""n"":12,""b"":""y""},{""a"":""z"",""c"":""w""}]")
+        Dim dt = KySoXMLHelper.JsonToDB("[{""a"":""x"",""n"":12,""b"":""y""},{""a"":""z"",""c"":""w"",""m"":34}]")
 
         Assert.Equal(2, dt.Rows.Count)
         Assert.Equal("12", dt.Rows(0)("n"))
         Assert.Equal("y", dt.Rows(0)("b"))
         Assert.Equal("z", dt.Rows(1)("a"))
         Assert.Equal("w", dt.Rows(1)("c"))
+        Assert.Equal("34", dt.Rows(1)("m"))
         Assert.Equal(DBNull.Value, dt.Rows(0)("c"))
     End Sub
 
@@ -35,22 +36,26 @@ Public Class JsonTests
         dt.Columns.Add("s", GetType(String))
         dt.Columns.Add("n", GetType(Integer))
         dt.Rows.Add("a\b""c", 1)
-        dt.Rows.Add("d", 2)
+        dt.Rows.Add("d" & vbLf, 2)
         Dim json As New JsonSurpport()
 
-        Assert.Equal("[{""s"":""a\\b\""c"",""n"":1},{""s"":""d"",""n"":2}]", json.DatatableToJson(dt, True))
-        Assert.Equal("{""s"":""a\\b\""c"",""n"":1},{""s"":""d"",""n"":2}", json.DatatableToJson(dt, False))
+        Assert.Equal("[{""s"":""a\\b\""c"",""n"":1},{""s"":""d\u000a"",""n"":2}]", json.DatatableToJson(dt, True))
+        Assert.Equal("{""s"":""a\\b\""c"",""n"":1},{""s"":""d\u000a"",""n"":2}", json.DatatableToJson(dt, False))
     End Sub
 
     <Fact>
-    Public Sub DatatableToJson_WritesADecimalWithADotUnderVietnameseCulture()
+    Public Sub DatatableToJson_WritesNumbersBooleansAndNullsAsJson_InVietnameseOrEnglishCulture()
         Dim dt As New DataTable
         dt.Columns.Add("d", GetType(Decimal))
-        dt.Rows.Add(1234.5D)
+        dt.Columns.Add("b", GetType(Boolean))
+        dt.Columns.Add("n", GetType(Integer))
+        dt.Rows.Add(1234.5D, True, DBNull.Value)
         Dim saved = Thread.CurrentThread.CurrentCulture
-        Thread.CurrentThread.CurrentCulture = New CultureInfo("vi-VN")
         Try
-            Assert.Equal("{""d"":1234.5}", New JsonSurpport().DatatableToJson(dt, False))
+            For Each culture In {"vi-VN", "en-US"}
+                Thread.CurrentThread.CurrentCulture = New CultureInfo(culture)
+                Assert.Equal("{""d"":1234.5,""b"":true,""n"":null}", New JsonSurpport().DatatableToJson(dt, False))
+            Next
         Finally
             Thread.CurrentThread.CurrentCulture = saved
         End Try
