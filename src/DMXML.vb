@@ -87,9 +87,9 @@ Public Class WebService_KySo
     Public Sub New()
     End Sub
 
-    Public Sub New(url__1 As String, methodName__2 As String)
-        Url = url__1
-        MethodName = methodName__2
+    Public Sub New(_url As String, _methodName As String)
+        Url = _url
+        MethodName = _methodName
     End Sub
 
     Public Shared Function ValidateRemoteCertificate(sender As Object, certificate As X509Certificate, chain As X509Chain, sslPolicyErrors As Object) As Boolean
@@ -110,32 +110,32 @@ Public Class WebService_KySo
         ServicePointManager.ServerCertificateValidationCallback = AddressOf ValidateRemoteCertificate
 
         '2.3 Khai báo các thông tin cho request
-        Dim request__1 = DirectCast(HttpWebRequest.Create(Url & MethodName), HttpWebRequest)
+        Dim request = DirectCast(HttpWebRequest.Create(Url & MethodName), HttpWebRequest)
 
         If Not String.IsNullOrEmpty(UrsName) AndAlso Not String.IsNullOrEmpty(Pass) Then
             Dim encoded As New String(Convert.ToBase64String(Encoding.UTF8.GetBytes(UrsName & ":" & Pass)))
-            request__1.Headers.Add("Authorization", "Basic " & encoded)
+            request.Headers.Add("Authorization", "Basic " & encoded)
         End If
-        request__1.ContentType = "application/json; charset=UTF-8"
+        request.ContentType = "application/json; charset=UTF-8"
 
 
         If Not String.IsNullOrEmpty(data) Then
-            request__1.Method = "POST"
+            request.Method = "POST"
 
             Dim byteData As Byte() = Encoding.UTF8.GetBytes(data)
 
             ' Errors while connecting or sending the body happen outside the Try and reach the
             ' caller.
-            Using postStream As Stream = request__1.GetRequestStream()
+            Using postStream As Stream = request.GetRequestStream()
                 postStream.Write(byteData, 0, byteData.Count)
             End Using
         Else
-            request__1.Method = WebRequestMethods.Http.Get
+            request.Method = WebRequestMethods.Http.Get
         End If
 
         Try
 
-            Using reader As StreamReader = New StreamReader(request__1.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(request.GetResponse().GetResponseStream())
                 Dim dataString As String = reader.ReadToEnd()
                 Me.ResultString = dataString
             End Using
@@ -156,28 +156,28 @@ Public Class WebService_KySo
         ServicePointManager.ServerCertificateValidationCallback = AddressOf ValidateRemoteCertificate
 
         '2.3 Khai báo các thông tin cho request
-        Dim request__1 = DirectCast(HttpWebRequest.Create(_url), HttpWebRequest)
+        Dim request = DirectCast(HttpWebRequest.Create(_url), HttpWebRequest)
 
         If Not String.IsNullOrEmpty(UrsName) AndAlso Not String.IsNullOrEmpty(Pass) Then
             Dim encoded As New String(Convert.ToBase64String(Encoding.UTF8.GetBytes(UrsName & ":" & Pass)))
-            request__1.Headers.Add("Authorization", "Basic " & encoded)
+            request.Headers.Add("Authorization", "Basic " & encoded)
         End If
-        request__1.ContentType = "application/json; charset=UTF-8"
+        request.ContentType = "application/json; charset=UTF-8"
         ' HttpWebRequest rejects a body on GET, so data must be empty when method is GET.
-        request__1.Method = method
+        request.Method = method
 
         If Not String.IsNullOrEmpty(data) Then
 
             Dim byteData As Byte() = Encoding.UTF8.GetBytes(data)
 
-            Using postStream As Stream = request__1.GetRequestStream()
+            Using postStream As Stream = request.GetRequestStream()
                 postStream.Write(byteData, 0, byteData.Count)
             End Using
         End If
 
         Try
 
-            Using reader As StreamReader = New StreamReader(request__1.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(request.GetResponse().GetResponseStream())
                 Dim dataString As String = reader.ReadToEnd()
                 Me.ResultString = dataString
             End Using
@@ -186,7 +186,7 @@ Public Class WebService_KySo
         End Try
     End Sub
 
-    Public Sub Invoke(_url As String, method As String, str As String)
+    Public Sub Invoke(_url As String, method As String, taxCode As String)
         '2. Tạo request
 
         '2.1 Khai báo các loại bảo mật không trùng lặp mới được gọi api
@@ -197,32 +197,32 @@ Public Class WebService_KySo
         ServicePointManager.ServerCertificateValidationCallback = AddressOf ValidateRemoteCertificate
 
         '2.3 Khai báo các thông tin cho request
-        Dim request__1 = DirectCast(HttpWebRequest.Create(_url), HttpWebRequest)
+        Dim request = DirectCast(HttpWebRequest.Create(_url), HttpWebRequest)
 
         If Not String.IsNullOrEmpty(UrsName) AndAlso Not String.IsNullOrEmpty(Pass) Then
             ' Joins user, password and a 32-character lowercase GUID with colons. The Base64
             ' result is sent without a "Basic" prefix.
             Dim auth As String = UrsName & ":" & Pass & ":" & Guid.NewGuid().ToString("N").ToLower()
             Dim bytes As Byte() = Encoding.UTF8.GetBytes(auth)
-            request__1.Headers.Add("Authentication", Convert.ToBase64String(bytes))
+            request.Headers.Add("Authentication", Convert.ToBase64String(bytes))
             ' TaxCode is sent only together with the credentials.
-            request__1.Headers.Add("TaxCode", str)
+            request.Headers.Add("TaxCode", taxCode)
         End If
-        request__1.ContentType = "application/json; charset=UTF-8"
-        request__1.Method = method
+        request.ContentType = "application/json; charset=UTF-8"
+        request.Method = method
 
         If Not String.IsNullOrEmpty(data) Then
 
             Dim byteData As Byte() = Encoding.UTF8.GetBytes(data)
 
-            Using postStream As Stream = request__1.GetRequestStream()
+            Using postStream As Stream = request.GetRequestStream()
                 postStream.Write(byteData, 0, byteData.Count)
             End Using
         End If
 
         Try
 
-            Using reader As StreamReader = New StreamReader(request__1.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(request.GetResponse().GetResponseStream())
                 Dim dataString As String = reader.ReadToEnd()
                 Me.ResultString = dataString
             End Using
