@@ -234,11 +234,11 @@ End Class
 
 
 Public Class JsonSurpport
-    Public Function DatatableToJson(_dt As DataTable, _guild As Boolean) As String
+    Public Function DatatableToJson(_dt As DataTable, _withBrackets As Boolean) As String
         Dim rs As String = ""
-        ' When _guild is False, several rows come out as objects joined by commas with no
+        ' When _withBrackets is False, several rows come out as objects joined by commas with no
         ' brackets.
-        If _guild Then
+        If _withBrackets Then
             rs = "["
         End If
 
@@ -270,7 +270,7 @@ Public Class JsonSurpport
             rs += "}"
         Next
 
-        If _guild Then rs += "]"
+        If _withBrackets Then rs += "]"
         Return rs
     End Function
 
