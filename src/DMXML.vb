@@ -104,7 +104,7 @@ Public Class WebService_KySo
         ServicePointManager.Expect100Continue = True
         ' ServicePointManager settings are process-wide and apply to every later request in
         ' the program.
-        ServicePointManager.SecurityProtocol = CType(3072, SecurityProtocolType)
+        ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
         '2.2 Kiểm tra chứng thư của máy chủ
         ServicePointManager.ServerCertificateValidationCallback = AddressOf ValidateRemoteCertificate
@@ -113,7 +113,7 @@ Public Class WebService_KySo
         Dim request = DirectCast(HttpWebRequest.Create(Url & MethodName), HttpWebRequest)
 
         If Not String.IsNullOrEmpty(UrsName) AndAlso Not String.IsNullOrEmpty(Pass) Then
-            Dim encoded As New String(Convert.ToBase64String(Encoding.UTF8.GetBytes(UrsName & ":" & Pass)))
+            Dim encoded As String = Convert.ToBase64String(Encoding.UTF8.GetBytes(UrsName & ":" & Pass))
             request.Headers.Add("Authorization", "Basic " & encoded)
         End If
         request.ContentType = "application/json; charset=UTF-8"
@@ -136,8 +136,7 @@ Public Class WebService_KySo
         Try
 
             Using reader As StreamReader = New StreamReader(request.GetResponse().GetResponseStream())
-                Dim dataString As String = reader.ReadToEnd()
-                Me.ResultString = dataString
+                Me.ResultString = reader.ReadToEnd()
             End Using
         Catch exception As Exception
             ' On failure ResultString holds the exception text instead of the reply.
@@ -150,7 +149,7 @@ Public Class WebService_KySo
 
         '2.1 Khai báo các loại bảo mật không trùng lặp mới được gọi api
         ServicePointManager.Expect100Continue = True
-        ServicePointManager.SecurityProtocol = CType(3072, SecurityProtocolType)
+        ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
         '2.2 Kiểm tra chứng thư của máy chủ
         ServicePointManager.ServerCertificateValidationCallback = AddressOf ValidateRemoteCertificate
@@ -159,7 +158,7 @@ Public Class WebService_KySo
         Dim request = DirectCast(HttpWebRequest.Create(_url), HttpWebRequest)
 
         If Not String.IsNullOrEmpty(UrsName) AndAlso Not String.IsNullOrEmpty(Pass) Then
-            Dim encoded As New String(Convert.ToBase64String(Encoding.UTF8.GetBytes(UrsName & ":" & Pass)))
+            Dim encoded As String = Convert.ToBase64String(Encoding.UTF8.GetBytes(UrsName & ":" & Pass))
             request.Headers.Add("Authorization", "Basic " & encoded)
         End If
         request.ContentType = "application/json; charset=UTF-8"
@@ -178,8 +177,7 @@ Public Class WebService_KySo
         Try
 
             Using reader As StreamReader = New StreamReader(request.GetResponse().GetResponseStream())
-                Dim dataString As String = reader.ReadToEnd()
-                Me.ResultString = dataString
+                Me.ResultString = reader.ReadToEnd()
             End Using
         Catch exception As Exception
             ResultString = exception.ToString()
@@ -191,7 +189,7 @@ Public Class WebService_KySo
 
         '2.1 Khai báo các loại bảo mật không trùng lặp mới được gọi api
         ServicePointManager.Expect100Continue = True
-        ServicePointManager.SecurityProtocol = CType(3072, SecurityProtocolType)
+        ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
         '2.2 Kiểm tra chứng thư của máy chủ
         ServicePointManager.ServerCertificateValidationCallback = AddressOf ValidateRemoteCertificate
@@ -223,8 +221,7 @@ Public Class WebService_KySo
         Try
 
             Using reader As StreamReader = New StreamReader(request.GetResponse().GetResponseStream())
-                Dim dataString As String = reader.ReadToEnd()
-                Me.ResultString = dataString
+                Me.ResultString = reader.ReadToEnd()
             End Using
         Catch exception As Exception
             ResultString = exception.ToString()
@@ -262,7 +259,7 @@ Public Class JsonSurpport
                 Else
                     ' Numbers are written with a dot as the decimal mark whatever the culture,
                     ' and True/False as true/false.
-                    rs += Convert.ToString(dr(col.ColumnName), Globalization.CultureInfo.InvariantCulture).ToLower.Replace("\", "\\").Replace("""", "\""") & ""
+                    rs += Convert.ToString(dr(col.ColumnName), Globalization.CultureInfo.InvariantCulture).ToLower.Replace("\", "\\").Replace("""", "\""")
                 End If
 
                 If Not c Then c = True

@@ -20,7 +20,6 @@ Public Class frmThietLapKySo12
     ''' text box empty.
     ''' </summary>
     Protected Overridable Sub ReadConfigs()
-        Dim sSQL = ""
         Dim tbReg As DataTable
 
         tbReg = ModRegedit.GetRegedit("Where Section = '" & sSection & "'")
@@ -93,7 +92,6 @@ Public Class frmThietLapKySo12
         ModRegedit.SetRegedit(sSection, txtECAPin.Name, txtECAPin.Text)
     End Sub
     Protected Overridable Sub KhoiTaoDanhMuc()
-        Dim sSQL = ""
     End Sub
 
 #End Region
@@ -135,8 +133,8 @@ Public Class frmThietLapKySo12
         ' If another handler already cancelled the close, DialogResult is left untouched.
         If e.Cancel Then Return
 
-        ' None is 0, so DialogResult is only overridden when _dialogResult holds another value.
-        If Me._dialogResult <> 0 Then DialogResult = Me._dialogResult
+        ' DialogResult is only overridden when _dialogResult holds a value other than None.
+        If Me._dialogResult <> DialogResult.None Then DialogResult = Me._dialogResult
 
     End Sub
 
