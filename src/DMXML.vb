@@ -98,18 +98,18 @@ Public Class WebService_KySo
     End Function
 
     Public Sub Invoke()
-        '2. Tạo request
+        ' Tạo request
 
-        '2.1 Khai báo các loại bảo mật không trùng lặp mới được gọi api
+        ' Khai báo các loại bảo mật không trùng lặp mới được gọi api
         ServicePointManager.Expect100Continue = True
         ' ServicePointManager settings are process-wide and apply to every later request in
         ' the program.
         ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
-        '2.2 Kiểm tra chứng thư của máy chủ
+        ' Kiểm tra chứng thư của máy chủ
         ServicePointManager.ServerCertificateValidationCallback = AddressOf ValidateRemoteCertificate
 
-        '2.3 Khai báo các thông tin cho request
+        ' Khai báo các thông tin cho request
         Dim request = DirectCast(HttpWebRequest.Create(Url & MethodName), HttpWebRequest)
 
         If Not String.IsNullOrEmpty(UrsName) AndAlso Not String.IsNullOrEmpty(Pass) Then
@@ -145,16 +145,16 @@ Public Class WebService_KySo
     End Sub
 
     Public Sub Invoke(_url As String, method As String)
-        '2. Tạo request
+        ' Tạo request
 
-        '2.1 Khai báo các loại bảo mật không trùng lặp mới được gọi api
+        ' Khai báo các loại bảo mật không trùng lặp mới được gọi api
         ServicePointManager.Expect100Continue = True
         ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
-        '2.2 Kiểm tra chứng thư của máy chủ
+        ' Kiểm tra chứng thư của máy chủ
         ServicePointManager.ServerCertificateValidationCallback = AddressOf ValidateRemoteCertificate
 
-        '2.3 Khai báo các thông tin cho request
+        ' Khai báo các thông tin cho request
         Dim request = DirectCast(HttpWebRequest.Create(_url), HttpWebRequest)
 
         If Not String.IsNullOrEmpty(UrsName) AndAlso Not String.IsNullOrEmpty(Pass) Then
@@ -185,16 +185,16 @@ Public Class WebService_KySo
     End Sub
 
     Public Sub Invoke(_url As String, method As String, taxCode As String)
-        '2. Tạo request
+        ' Tạo request
 
-        '2.1 Khai báo các loại bảo mật không trùng lặp mới được gọi api
+        ' Khai báo các loại bảo mật không trùng lặp mới được gọi api
         ServicePointManager.Expect100Continue = True
         ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
-        '2.2 Kiểm tra chứng thư của máy chủ
+        ' Kiểm tra chứng thư của máy chủ
         ServicePointManager.ServerCertificateValidationCallback = AddressOf ValidateRemoteCertificate
 
-        '2.3 Khai báo các thông tin cho request
+        ' Khai báo các thông tin cho request
         Dim request = DirectCast(HttpWebRequest.Create(_url), HttpWebRequest)
 
         If Not String.IsNullOrEmpty(UrsName) AndAlso Not String.IsNullOrEmpty(Pass) Then
